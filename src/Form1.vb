@@ -108,9 +108,9 @@ Public Class Form1
                     pixel = pic1.GetPixel(i, j)
 
                     'Find difference between real components
-                    red = pixel.R - pixel2.R
-                    green = pixel.G - pixel2.G
-                    blue = pixel.B - pixel2.B
+                    red = CInt(pixel.R) - pixel2.R
+                    green = CInt(pixel.G) - pixel2.G
+                    blue = CInt(pixel.B) - pixel2.B
 
                     'Calculate absolute difference
                     tmp_Score = red * red + green * green + blue * blue
