@@ -262,8 +262,8 @@ Public Class Form1
     Sub LoadFolderTree(ByVal path As String)
         If IO.Directory.Exists(path) Then
             Dim tNode As TreeNode
-            ' Drive roots such as "C:\" keep the full path as their text, which NavigateTo matches
-            ' against the first segment plus "\".
+            ' Drive roots such as "C:\" or "/" keep the full path as their text, which NavigateTo
+            ' matches against the first segment plus the directory separator.
             If path.Length <= 3 Then
                 tNode = tvwFolders.Nodes.Add(path)
             Else
@@ -283,7 +283,7 @@ Public Class Form1
             ' show one level ahead.
             If Node.Nodes.Count = 0 Then
                 For Each tempone In IO.Directory.GetDirectories(DirPath)
-                    templasti = tempone.LastIndexOf("\")
+                    templasti = tempone.LastIndexOf(IO.Path.DirectorySeparatorChar)
                     tempTwo = tempone.Substring(templasti + 1, tempone.Length - templasti - 1)
                     Node.Nodes.Add(tempTwo)
                     Node.LastNode.Tag = tempone
@@ -436,13 +436,14 @@ Public Class Form1
             Dim tnc As Object = Nothing
             Dim first As Boolean = True
             If System.IO.Directory.Exists(Path) Then
-                ' The first segment, such as "C:", gets "\" appended to match a drive node. Later
+                ' The first segment, such as "C:", gets the directory separator appended to match a
+                ' drive node ("/" on Linux, where the first segment is empty). Later
                 ' segments are matched without regard to case among the current node's children.
                 ' Expanding each match loads its next level through AfterExpand.
-                Dim dirs() As String = Split(Path, "\")
+                Dim dirs() As String = Split(Path, IO.Path.DirectorySeparatorChar)
                 For Each s As String In dirs
                     If first Then
-                        s = s & "\"
+                        s = s & IO.Path.DirectorySeparatorChar
                         tnc = tvwFolders.Nodes
                         first = False
                     End If
