@@ -242,7 +242,9 @@ Public Class Form1
         Next
 
         'shows found files
-        If cnt1 = 1 Then
+        If Not enableSearch Then
+            ' StopSearch has already reported the interruption.
+        ElseIf cnt1 = 1 Then
             tssStatus1.Text = "Found 1 file"
         Else
             tssStatus1.Text = "Found " & cnt1 & " files"
