@@ -107,8 +107,7 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ClickingAPaletteSetsTheBrushToThePixelUnderThePointer()
-        Dim palettes = {form.picPalette, form.picPalette2}
-        For Each palette In palettes
+        For Each palette In {form.picPalette, form.picPalette2}
             Dim expected As Integer = CType(palette.Image, Bitmap).GetPixel(20, 60).ToArgb()
             Raise(palette, "OnMouseMove", Mouse(20, 60))
             Raise(palette, "OnClick", EventArgs.Empty)
@@ -140,11 +139,12 @@ Public Class Form1Tests
         Dim node As TreeNode = Navigate(folder)
         Dim a As TreeNode = node.Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "a")
         Dim deep As TreeNode = a.Nodes(0)
+        Dim loaded = node.Nodes.Cast(Of TreeNode).Append(deep).ToArray()
 
         node.Checked = False
-        Assert.All({a, node.Nodes(1), deep}, Sub(n) Assert.False(n.Checked))
+        Assert.All(loaded, Sub(n) Assert.False(n.Checked))
         node.Checked = True
-        Assert.All({a, node.Nodes(1), deep}, Sub(n) Assert.True(n.Checked))
+        Assert.All(loaded, Sub(n) Assert.True(n.Checked))
 
         Assert.Empty(deep.Nodes)
         a.Expand()
