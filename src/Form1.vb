@@ -11,7 +11,7 @@ Public Class Form1
     End Enum
 
     Private Declare Function FindWindowEx Lib "user32" Alias "FindWindowExA" (ByVal hWnd1 As Long, ByVal hWnd2 As Long, ByVal lpsz1 As String, ByVal lpsz2 As String) As Long
-    Private Declare Function SHAutoComplete Lib "Shlwapi.dll" (ByVal hWndEdit As Long, ByVal dwFlags As Long) As Long
+    Private Declare Function SHAutoComplete Lib "Shlwapi.dll" (ByVal hWndEdit As IntPtr, ByVal dwFlags As Integer) As Integer
 
     'Global variables
     Private painting As Boolean = False
@@ -67,6 +67,7 @@ Public Class Form1
             gpx.InterpolationMode = Drawing2D.InterpolationMode.HighQualityBilinear
         End If
         gpx.DrawImage(Source, 0, 0, bitmapDimension, bitmapDimension)
+        gpx.Dispose()
         Return bmp
     End Function
 
@@ -90,9 +91,11 @@ Public Class Form1
 
             'Load and shrink the bitmaps
             pic1 = Image.FromFile(SourceFile)
+            Dim loaded As Image = pic1
             ' Both images are stretched to the same square, ignoring aspect ratio, so pixels are
             ' compared at equal coordinates.
             pic1 = ShrinkImage(pic1, bitmapDimension, False)
+            loaded.Dispose()
             ' Lets Escape and the Stop button be processed between files.
             Application.DoEvents()
             pic2 = picDraw.Image
@@ -233,6 +236,9 @@ Public Class Form1
                             ' orders by score. The maximum is 200 * 200 = 40000, which still fits.
                             lsvPreview.Items.Add(score.ToString("00000"), cnt1).ToolTipText = file.FullName
                             cnt1 += 1
+                        ElseIf Thumb IsNot Nothing Then
+                            ' The thumbnail of a file that is not listed is released at once.
+                            Thumb.Dispose()
                         End If
                     End If
                 Next
@@ -338,7 +344,7 @@ Public Class Form1
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        SHAutoComplete(txtPath.Handle.ToInt64, CLng(SaisieSemiAuto.SHACF_FILESYS_ONLY))
+        SHAutoComplete(txtPath.Handle, SaisieSemiAuto.SHACF_FILESYS_ONLY)
         ' Lets the form see Escape before the focused control does.
         KeyPreview = True
         cmbFileSizeUnit.SelectedIndex = 2
@@ -384,12 +390,14 @@ Public Class Form1
 
     Private Sub PaintSign(ByVal x As Integer, ByVal y As Integer)
         If painting Then
+            Dim previous As Image = picDraw.Image
             bmp = New Bitmap(picDraw.Image)
             drawGraphics = Graphics.FromImage(bmp)
             ' Centres the dot on the pointer. For example, size 30 offsets by 15, so the dot spans
             ' x - 15 to x + 15.
             drawGraphics.FillEllipse(brush, x - CInt(brushSize / 2), y - CInt(brushSize / 2), brushSize, brushSize)
             picDraw.Image = bmp
+            previous.Dispose()
             drawGraphics.Dispose()
             GC.SuppressFinalize(bmp)
             GC.SuppressFinalize(drawGraphics)
@@ -533,10 +541,12 @@ Public Class Form1
     End Sub
 
     Private Sub btnClear_Click(sender As Object, e As System.EventArgs) Handles btnClear.Click
+        Dim previous As Image = picDraw.Image
         bmp = New Bitmap(picDraw.Image)
         drawGraphics = Graphics.FromImage(bmp)
         drawGraphics.FillRectangle(Brushes.White, 0, 0, picDraw.Width, picDraw.Height)
         picDraw.Image = bmp
+        previous.Dispose()
         drawGraphics.Dispose()
         GC.SuppressFinalize(bmp)
         GC.SuppressFinalize(drawGraphics)
@@ -568,8 +578,12 @@ Public Class Form1
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             Try
                 Dim bmp As Bitmap = New Bitmap(OpenFileDialog1.FileName)
+                Dim loaded As Bitmap = bmp
                 bmp = ShrinkImage(bmp, bitmapDimension, False)
+                loaded.Dispose()
+                Dim previous As Image = picDraw.Image
                 picDraw.Image = bmp
+                previous.Dispose()
             Catch ex As Exception
                 MessageBox.Show("Cannot read file. Original error: " & ex.Message)
             Finally

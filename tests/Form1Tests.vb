@@ -91,6 +91,7 @@ Public Class Form1Tests
     Public Sub DraggingOnTheCanvasPaintsDotsOfTheBrushSize()
         form.tbrPointerSize.Value = 10
         Raise(form.tbrPointerSize, "OnScroll", EventArgs.Empty)
+        Dim blank As Bitmap = Canvas()
         Raise(form.picDraw, "OnMouseDown", Mouse(50, 50))
         Raise(form.picDraw, "OnMouseMove", Mouse(120, 80))
         Raise(form.picDraw, "OnMouseUp", Mouse(120, 80))
@@ -103,6 +104,8 @@ Public Class Form1Tests
         Assert.Equal(brushColor, Canvas.GetPixel(120, 80).ToArgb())
         ' Once the button is up, moving paints nothing.
         Assert.Equal(Color.White.ToArgb(), Canvas.GetPixel(150, 150).ToArgb())
+        ' Each replaced canvas is released.
+        Assert.Throws(Of ArgumentException)(Function() blank.Width)
     End Sub
 
     <Fact>
