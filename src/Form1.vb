@@ -79,7 +79,7 @@ Public Class Form1
         ' A pixel counts when the squared RGB distance is below likeness squared. For example,
         ' likeness 128 gives 16384, and a difference of (100, 50, 50) gives 10000 + 2500 + 2500 =
         ' 15000, which counts.
-        Dim lash As Integer = likeness * likeness
+        Dim likenessSquared As Integer = likeness * likeness
         Dim blue, green, red As Integer
 
         Dim pixel As Color
@@ -119,7 +119,7 @@ Public Class Form1
                     tmp_Score = red * red + green * green + blue * blue
 
                     'Count actual score points (count only pixel similar in color to the source)
-                    If tmp_Score < lash Then
+                    If tmp_Score < likenessSquared Then
                         score += 1
                     End If
 
@@ -163,12 +163,12 @@ Public Class Form1
 
     Sub StartSearch()
         Dim score As Integer = 0
-        Dim cnt1 As Integer = 0
-        Dim cnt2 As Integer = 0
+        Dim foundCount As Integer = 0
+        Dim comparedCount As Integer = 0
         Dim filesize As Integer
         Dim file As IO.FileInfo
         Dim di As System.IO.DirectoryInfo
-        Dim scrs As IO.FileInfo()
+        Dim files As IO.FileInfo()
         Dim Thumb As System.Drawing.Image = Nothing
 
         'update GUI
@@ -192,13 +192,13 @@ Public Class Form1
             If n.Checked Then
                 di = New IO.DirectoryInfo(n.Tag)
                 Try
-                    scrs = di.GetFiles(txtFilePattern.Text)
+                    files = di.GetFiles(txtFilePattern.Text)
                 Catch ex As Exception
                     'Access to a folder denied, skip
                     Continue For
                 End Try
 
-                For Each file In scrs
+                For Each file In files
                     ' Checked once per file. StopSearch only clears enableSearch, and this loop
                     ' notices it at the next file.
                     If enableSearch = False Then
@@ -218,11 +218,11 @@ Public Class Form1
                     If filesize < dudFileSize.Text * (1024 ^ cmbFileSizeUnit.SelectedIndex) Then
 
                         'show current filename
-                        tssStatus1.Text = file.FullName & " (" & cnt1 & "/" & cnt2 & ")"
-                        Me.Text = "(" & cnt1 & "/" & cnt2 & ") " & file.FullName
-                        cnt2 += 1
+                        tssStatus1.Text = file.FullName & " (" & foundCount & "/" & comparedCount & ")"
+                        Me.Text = "(" & foundCount & "/" & comparedCount & ") " & file.FullName
+                        comparedCount += 1
                         ' Pumps messages at files 1, 51, 101 and so on.
-                        If cnt2 Mod 50 = 1 Then
+                        If comparedCount Mod 50 = 1 Then
                             Application.DoEvents()
                         End If
 
@@ -231,11 +231,11 @@ Public Class Form1
 
                         If score > 0 Then
                             'show found images
-                            imlPreview.Images.Add(cnt1, Thumb)
+                            imlPreview.Images.Add(foundCount, Thumb)
                             ' The score is padded to five digits so the descending text sort
                             ' orders by score. The maximum is 200 * 200 = 40000, which still fits.
-                            lsvPreview.Items.Add(score.ToString("00000"), cnt1).ToolTipText = file.FullName
-                            cnt1 += 1
+                            lsvPreview.Items.Add(score.ToString("00000"), foundCount).ToolTipText = file.FullName
+                            foundCount += 1
                         ElseIf Thumb IsNot Nothing Then
                             ' The thumbnail of a file that is not listed is released at once.
                             Thumb.Dispose()
@@ -250,10 +250,10 @@ Public Class Form1
         'shows found files
         If Not enableSearch Then
             ' StopSearch has already reported the interruption.
-        ElseIf cnt1 = 1 Then
+        ElseIf foundCount = 1 Then
             tssStatus1.Text = "Found 1 file"
         Else
-            tssStatus1.Text = "Found " & cnt1 & " files"
+            tssStatus1.Text = "Found " & foundCount & " files"
         End If
         btnGo.Text = strSearch
         searching = False
@@ -284,17 +284,17 @@ Public Class Form1
 
     Public Sub LoadDir(ByVal DirPath As String, ByVal Node As TreeNode)
         Try
-            Dim tempone As String
-            Dim templasti As Integer
-            Dim tempTwo As String
+            Dim subDir As String
+            Dim lastSeparator As Integer
+            Dim subDirName As String
             ' A node is filled only once. AfterExpand loads the grandchildren, so expand signs
             ' show one level ahead.
             If Node.Nodes.Count = 0 Then
-                For Each tempone In IO.Directory.GetDirectories(DirPath)
-                    templasti = tempone.LastIndexOf(IO.Path.DirectorySeparatorChar)
-                    tempTwo = tempone.Substring(templasti + 1, tempone.Length - templasti - 1)
-                    Node.Nodes.Add(tempTwo)
-                    Node.LastNode.Tag = tempone
+                For Each subDir In IO.Directory.GetDirectories(DirPath)
+                    lastSeparator = subDir.LastIndexOf(IO.Path.DirectorySeparatorChar)
+                    subDirName = subDir.Substring(lastSeparator + 1, subDir.Length - lastSeparator - 1)
+                    Node.Nodes.Add(subDirName)
+                    Node.LastNode.Tag = subDir
                 Next
             End If
         Catch e As IO.DirectoryNotFoundException
@@ -377,14 +377,14 @@ Public Class Form1
         brush = New SolidBrush(picBrushColor.BackColor)
     End Sub
 
-    Private Sub picDestination_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picDraw.MouseDown
+    Private Sub picDraw_MouseDown(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picDraw.MouseDown
         If searching = False Then
             painting = True
             PaintSign(e.X, e.Y)
         End If
     End Sub
 
-    Private Sub picDestination_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picDraw.MouseMove
+    Private Sub picDraw_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picDraw.MouseMove
         PaintSign(e.X, e.Y)
     End Sub
 
@@ -405,7 +405,7 @@ Public Class Form1
         End If
     End Sub
 
-    Private Sub picDestination_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picDraw.MouseUp
+    Private Sub picDraw_MouseUp(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picDraw.MouseUp
         painting = False
     End Sub
 
