@@ -305,9 +305,7 @@ Public Class Form1
     End Sub
 
     Private Sub tvwFolders_AfterCheck(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles tvwFolders.AfterCheck
-        Dim Parent As TreeNode
-        Parent = e.Node.Parent
-        If Parent Is Nothing Then
+        If e.Node.Parent Is Nothing Then
             Exit Sub
         End If
         ' Setting Checked on each loaded child raises AfterCheck for it, so the change cascades
@@ -353,8 +351,7 @@ Public Class Form1
             LoadFolderTree(di.ToString)
         Next
 
-        Dim tempPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal)
-        txtPath.Text = tempPath
+        txtPath.Text = System.Environment.GetFolderPath(Environment.SpecialFolder.Personal)
 
         'Maybe got arguments
         If System.Environment.GetCommandLineArgs.Count > 1 Then
@@ -443,7 +440,7 @@ Public Class Form1
         Try
             Dim tn As System.Windows.Forms.TreeNode = Nothing
             Dim out As System.Windows.Forms.TreeNode = Nothing
-            Dim tnc As Object = Nothing
+            Dim tnc As System.Windows.Forms.TreeNodeCollection = Nothing
             Dim first As Boolean = True
             If System.IO.Directory.Exists(Path) Then
                 ' The first segment, such as "C:", gets the directory separator appended to match a
@@ -457,7 +454,7 @@ Public Class Form1
                         tnc = tvwFolders.Nodes
                         first = False
                     End If
-                    For Each tn In CType(tnc, System.Windows.Forms.TreeNodeCollection)
+                    For Each tn In tnc
                         If UCase(tn.Text) = UCase(s) Then
                             out = tn
                             tn.Expand()
@@ -477,13 +474,13 @@ Public Class Form1
     Private Sub tbrLikeness_Scroll(sender As Object, e As System.EventArgs) Handles tbrLikeness.Scroll
         ' A slider range of 1..256 gives a likeness of 255..0, and the default of 128 matches the
         ' initial &H80. At 256, likeness is 0, no pixel can score, and every file is dropped.
-        likeness = 0 + &H100 - tbrLikeness.Value
+        likeness = &H100 - tbrLikeness.Value
     End Sub
 
     Private Sub lsvPreview_DoubleClick(sender As Object, e As System.EventArgs) Handles lsvPreview.DoubleClick
         ' The full path is kept in ToolTipText. "/select," opens the folder with that file
         ' highlighted.
-        System.Diagnostics.Process.Start("explorer.exe", "/select," & lsvPreview.SelectedItems(0).ToolTipText.ToString())
+        System.Diagnostics.Process.Start("explorer.exe", "/select," & lsvPreview.SelectedItems(0).ToolTipText)
     End Sub
 
     Private Sub lsvPreview_SelectedIndexChanged(sender As Object, e As System.EventArgs) Handles lsvPreview.SelectedIndexChanged
@@ -527,7 +524,7 @@ Public Class Form1
 
     Private Sub picPalette2_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles picPalette2.MouseMove
         On Error Resume Next
-        Dim tmpBitmap As Bitmap = picPalette2.Image()
+        Dim tmpBitmap As Bitmap = picPalette2.Image
         currentColor = tmpBitmap.GetPixel(e.X, e.Y)
         tssStatus1.Text = "(" & currentColor.R & "," & currentColor.G & "," & currentColor.B & ")"
     End Sub
